@@ -1,0 +1,3 @@
+Public Class FrmPrtScr
+
+End Class

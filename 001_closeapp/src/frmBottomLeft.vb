@@ -1,0 +1,3 @@
+Public Class frmBottomLeft
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmBottomRight
+
+End Class

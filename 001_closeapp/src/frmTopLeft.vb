@@ -1,0 +1,3 @@
+Public Class frmTopLeft
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmTopRright
+
+End Class
