@@ -264,6 +264,7 @@ Public Class frmScr
 
                 hideforms()
 
+                end_y_location = 0 - Form1.Height
                 X_progres = 0
                 Y_progres = (p.Y - end_y_location) / 10
 
@@ -351,6 +352,7 @@ Public Class frmScr
 
                 hideforms()
 
+                end_y_location = 0 - Form1.Height
                 X_progres = 0
                 Y_progres = (p.Y - end_y_location) / 10
 

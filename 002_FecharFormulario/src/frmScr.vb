@@ -272,9 +272,9 @@ Public Class frmScr
 
                 hideforms()
 
+                end_y_location = 0 - form1.Height
                 X_progres = 0
-                ' end_y_location is not assigned in this case. The step and its direction depend
-                ' on whatever value an earlier case left there.
+                ' The step is measured to just above the top edge, whatever move ran before.
                 Y_progres = (p.Y - end_y_location) / 10
                 form1.Location = New Point(form1.Location.X - X_progres * 0.9, form1.Location.Y - Y_progres)
 
@@ -348,6 +348,7 @@ Public Class frmScr
             Case "8"
 
                 hideforms()
+                end_y_location = 0 - form1.Height
                 X_progres = 0
                 Y_progres = (p.Y - end_y_location) / 10
                 form1.Location = New Point(form1.Location.X + X_progres, form1.Location.Y + Y_progres)
