@@ -12,6 +12,9 @@ Public Class CloseappTests
         AssertSlide(main, main.btnDownRight, Question, 1, 1)
         AssertSlide(main, main.btnUp, Question, 0, -1)
         AssertSlide(main, main.btnLeft, Question, -1, 0)
+        ' From the left edge itself, left must still move and end off screen.
+        ShowAtStart(main, main.Size, 0)
+        AssertSlide(main, main.btnLeft, Question, -1, 0)
     End Sub
 
     <Fact>

@@ -5,9 +5,10 @@ Imports Xunit
 
 ' Drives a main window as a user does and checks each closing, in either program.
 Module Driver
-    ReadOnly start As New Point(500, 300)
+    Dim start As Point
 
-    Function ShowAtStart(Of T As Form)(main As T, size As Size) As T
+    Function ShowAtStart(Of T As Form)(main As T, size As Size, Optional x As Integer = 500) As T
+        start = New Point(x, 300)
         main.Show()
         main.Size = size
         main.Location = start

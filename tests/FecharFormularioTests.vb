@@ -11,6 +11,9 @@ Public Class FecharFormularioTests
         AssertSlide(main, main.btnBaixo, "Quer repetir ? ", 0, 1)
         AssertSlide(main, main.btnCimaDireita, "Quer repetir ? ", 1, -1)
         AssertSlide(main, main.btnBaixoEsquerda, "Quer repetir ? ", -1, 1)
+        ' Nearer the left edge than its own width, left must still end with no part on screen.
+        ShowAtStart(main, main.Size, 100)
+        AssertSlide(main, main.btnEsquerda, "Quer repetir ? ", -1, 0)
     End Sub
 
     <Fact>

@@ -298,15 +298,15 @@ Public Class frmScr
 
                 hideforms()
 
-                ' With p.X of 480 on a screen 1920 wide this is 25, a step of 22.5 px per tick.
-                ' The slide ends once X is less than -p.X.
-                X_progres = p.X / screenWidth * 100
+                ' The step grows with the way to just past the left edge: with p.X of 480 and a
+                ' width of 300 on a screen 1920 wide this is 40.6, a step of 36.6 px per tick.
+                X_progres = (p.X + Form1.Width) / screenWidth * 100
                 Y_progres = 0
 
                 Form1.Location = New Point(Form1.Location.X - X_progres * 0.9, Form1.Location.Y - Y_progres)
 
                 '''' abfrage ob seiten verloren
-                If Form1.Location.X < 0 - p.X Then
+                If Form1.Location.X < 0 - Form1.Width Then
 
                     Timer1.Stop()
                     reclosing()

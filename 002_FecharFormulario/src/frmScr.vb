@@ -305,11 +305,11 @@ Public Class frmScr
             Case "5"
 
                 hideforms()
-                X_progres = p.X / screenWidth * 100
+                X_progres = (p.X + form1.Width) / screenWidth * 100
                 Y_progres = 0
                 form1.Location = New Point(form1.Location.X - X_progres * 0.9, form1.Location.Y - Y_progres)
 
-                If form1.Location.X < 0 - p.X Then
+                If form1.Location.X < 0 - form1.Width Then
                     Timer1.Stop()
                     Refechamento()
                 End If
