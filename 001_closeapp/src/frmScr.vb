@@ -8,6 +8,7 @@ Public Class frmScr
         ' The copy reads whatever is on screen inside Form1's bounds, so Form1 must still be
         ' visible here. It is hidden only later, in the first timer tick.
         screenGr.CopyFromScreen(screenBox.X, screenBox.Y, 0, 0, screenBox.Size, System.Drawing.CopyPixelOperation.SourceCopy)
+        screenGr.Dispose()
 
         p = Form1.Location
         Debug.Print(p.X)

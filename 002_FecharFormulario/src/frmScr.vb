@@ -18,6 +18,7 @@ Public Class frmScr
                            screen_capture.Y, 0, 0, _
                            screen_capture.Size, _
                            CopyPixelOperation.SourceCopy)
+        gfx.Dispose()
 
 
         p = form1.Location
