@@ -1,3 +1,3 @@
 Public Class frmBottomLeft
-
+    Inherits frmQuarter
 End Class

@@ -1,3 +1,3 @@
 Public Class frmBottomRight
-
+    Inherits frmQuarter
 End Class

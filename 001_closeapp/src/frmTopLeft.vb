@@ -1,3 +1,3 @@
 Public Class frmTopLeft
-
+    Inherits frmQuarter
 End Class

@@ -1,3 +1,3 @@
 Public Class frmTopRright
-
+    Inherits frmQuarter
 End Class
