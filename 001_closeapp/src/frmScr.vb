@@ -192,10 +192,6 @@ Public Class frmScr
         Dim mod_speed As Integer
         Dim speed_X As Integer
         Dim speed_Y As Integer
-        ' Direction is compared as text against numeric Case values and converted for the
-        ' comparison. 11 matches no Case, so in the four-panel mode this timer moves nothing and
-        ' Timer2 to Timer4 do the work.
-        Dim uu As String = direction
         ' The step shrinks as the window grows. With a 1920x1080 screen and a 400x300 window this
         ' is 3000 / 700 * 10, about 42.9, stored as 43.
         mod_speed = (screenWidth + screenHeight) / (Me.Width + Me.Height) * 10
@@ -208,7 +204,9 @@ Public Class frmScr
             speed_Y = 1
         End If
 
-        Select Case uu
+        ' 11 matches no Case, so in the four-panel mode this timer moves nothing and Timer2 to
+        ' Timer4 do the work.
+        Select Case direction
 
             Case 1
                 frmTopLeft.Location = New Point(frmTopLeft.Location.X - speed_X * mod_speed, frmTopLeft.Location.Y - speed_Y * mod_speed)
