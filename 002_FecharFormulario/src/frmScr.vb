@@ -228,7 +228,7 @@ Public Class frmScr
         ' A value with no matching Case, such as 11, leaves every window in place on each tick.
         Select Case direcao
 
-            Case "1"
+            Case 1
 
                 frmTopLeft.Location = New Point(frmTopLeft.Location.X - step_width * speed, frmTopLeft.Location.Y - step_height * speed)
                 frmTopLeft.PictureBox1.Location = New Point(frmTopLeft.PictureBox1.Location.X + 3, frmTopLeft.PictureBox1.Location.Y + 2)
@@ -249,7 +249,7 @@ Public Class frmScr
                     End If
                 End If
 
-            Case "2"
+            Case 2
 
                 ' Cases 2 to 9 move form1 itself, so the quadrant windows are hidden on every
                 ' tick.
@@ -269,7 +269,7 @@ Public Class frmScr
                     Refechamento()
                 End If
 
-            Case "3"
+            Case 3
 
                 hideforms()
 
@@ -285,7 +285,7 @@ Public Class frmScr
                 End If
 
 
-            Case "4"
+            Case 4
 
                 hideforms()
                 end_X_location = 0 - form1.Width
@@ -303,7 +303,7 @@ Public Class frmScr
                     Refechamento()
                 End If
 
-            Case "5"
+            Case 5
 
                 hideforms()
                 X_progres = (p.X + form1.Width) / screenWidth * 100
@@ -315,7 +315,7 @@ Public Class frmScr
                     Refechamento()
                 End If
 
-            Case "6"
+            Case 6
 
                 hideforms()
                 Y_progres = 0
@@ -327,7 +327,7 @@ Public Class frmScr
                     Refechamento()
                 End If
 
-            Case "7"
+            Case 7
 
                 hideforms()
                 end_X_location = 0 - form1.Width
@@ -346,7 +346,7 @@ Public Class frmScr
                 End If
 
 
-            Case "8"
+            Case 8
 
                 hideforms()
                 end_y_location = 0 - form1.Height
@@ -360,7 +360,7 @@ Public Class frmScr
                     Refechamento()
                 End If
 
-            Case "9"
+            Case 9
 
                 hideforms()
                 end_X_location = screenWidth
