@@ -36,7 +36,7 @@ Public Class frmScr
             frmTopLeft.Show()
             frmTopLeft.Location = New Point(p.X, p.Y)
 
-            frmTopLeft.PictureBox1.Size = New Size(Me.Width - 0, Me.Height - 0)
+            frmTopLeft.PictureBox1.Size = New Size(Me.Width, Me.Height)
             frmTopLeft.PictureBox1.Location = New Point(0, 0)
             frmTopLeft.PictureBox1.BackgroundImage = bmp
             With frmTopLeft.PictureBox1
@@ -50,7 +50,7 @@ Public Class frmScr
             frmTopRright.Show()
             frmTopRright.Location = New Point(p.X + (Me.Width / 2), p.Y)
 
-            frmTopRright.PictureBox1.Size = New Size(Me.Width - 0, Me.Height - 0)
+            frmTopRright.PictureBox1.Size = New Size(Me.Width, Me.Height)
             frmTopRright.PictureBox1.Location = New Point(0, 0)
             frmTopRright.PictureBox1.BackgroundImage = bmp
             With frmTopRright.PictureBox1
@@ -65,7 +65,7 @@ Public Class frmScr
             frmBottomLeft.Show()
             frmBottomLeft.Location = New Point(p.X, p.Y + (Me.Height / 2))
 
-            frmBottomLeft.PictureBox1.Size = New Size(Me.Width - 0, Me.Height - 0)
+            frmBottomLeft.PictureBox1.Size = New Size(Me.Width, Me.Height)
             frmBottomLeft.PictureBox1.Location = New Point(0, 0)
             frmBottomLeft.PictureBox1.BackgroundImage = bmp
             With frmBottomLeft.PictureBox1
@@ -79,7 +79,7 @@ Public Class frmScr
             frmBottomRight.Show()
             frmBottomRight.Location = New Point(p.X + (Me.Width / 2), p.Y + (Me.Height / 2))
 
-            frmBottomRight.PictureBox1.Size = New Size(Me.Width - 0, Me.Height - 0)
+            frmBottomRight.PictureBox1.Size = New Size(Me.Width, Me.Height)
             frmBottomRight.PictureBox1.Location = New Point(0, 0)
             frmBottomRight.PictureBox1.BackgroundImage = bmp
             With frmBottomRight.PictureBox1
@@ -101,7 +101,7 @@ Public Class frmScr
             FrmPrtScr.Panel1.Size = New Size(Me.Width / 2, Me.Height / 2)
             FrmPrtScr.Panel1.Location = New Point(0, 0)
             FrmPrtScr.PictureBox1.BackgroundImage = bmp
-            FrmPrtScr.PictureBox1.Size = New Size((Me.Width * 2) - 0, (Me.Height * 2) - 0)
+            FrmPrtScr.PictureBox1.Size = New Size(Me.Width * 2, Me.Height * 2)
             FrmPrtScr.PictureBox1.Location = New Point(0, 0)
             With FrmPrtScr.PictureBox1
                 .Left = 0
@@ -111,7 +111,7 @@ Public Class frmScr
             FrmPrtScr.Panel2.Size = New Size(Me.Width / 2, Me.Height / 2)
             FrmPrtScr.Panel2.Location = New Point(Me.Width / 2, 0)
             FrmPrtScr.PictureBox2.BackgroundImage = bmp
-            FrmPrtScr.PictureBox2.Size = New Size((Me.Width * 2) - 0, (Me.Height * 2) - 0)
+            FrmPrtScr.PictureBox2.Size = New Size(Me.Width * 2, Me.Height * 2)
             FrmPrtScr.PictureBox2.Location = New Point(0, 0)
             With FrmPrtScr.PictureBox2
                 .Left = (0 - Me.Width) / 2
@@ -121,7 +121,7 @@ Public Class frmScr
             FrmPrtScr.Panel3.Size = New Size(Me.Width / 2, Me.Height / 2)
             FrmPrtScr.Panel3.Location = New Point(0, Me.Height / 2)
             FrmPrtScr.PictureBox3.BackgroundImage = bmp
-            FrmPrtScr.PictureBox3.Size = New Size((Me.Width * 2) - 0, (Me.Height * 2) - 0)
+            FrmPrtScr.PictureBox3.Size = New Size(Me.Width * 2, Me.Height * 2)
             FrmPrtScr.PictureBox3.Location = New Point(0, 0)
             With FrmPrtScr.PictureBox3
                 .Left = 0
@@ -131,7 +131,7 @@ Public Class frmScr
             FrmPrtScr.Panel4.Size = New Size(Me.Width / 2, Me.Height / 2)
             FrmPrtScr.Panel4.Location = New Point(Me.Width / 2, Me.Height / 2)
             FrmPrtScr.PictureBox4.BackgroundImage = bmp
-            FrmPrtScr.PictureBox4.Size = New Size((Me.Width * 2) - 0, (Me.Height * 2) - 0)
+            FrmPrtScr.PictureBox4.Size = New Size(Me.Width * 2, Me.Height * 2)
             FrmPrtScr.PictureBox4.Location = New Point(0, 0)
             With FrmPrtScr.PictureBox4
                 .Left = (0 - Me.Width) / 2
