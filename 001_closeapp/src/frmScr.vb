@@ -163,9 +163,9 @@ Public Class frmScr
 
     Private Sub reclosing()
         Dim msg As Integer
-        ' Style 36 gives Yes/No buttons with a question icon. Answering No ends the whole
-        ' application at once through End, so no form closing events run.
-        msg = MsgBox("Do you want to reclosing ", 36, "Want Repeat the exercise ? ")
+        ' Answering No ends the whole application at once through End, so no form closing events
+        ' run.
+        msg = MsgBox("Do you want to reclosing ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Want Repeat the exercise ? ")
         If msg = vbNo Then
             End
         End If
@@ -416,7 +416,7 @@ Public Class frmScr
     End Sub
     Private Sub reclose2()
         Dim msg As Integer
-        msg = MsgBox("Do you want to reclosing ", 36, "Want Repeat the exercise ? ")
+        msg = MsgBox("Do you want to reclosing ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Want Repeat the exercise ? ")
         If msg = vbNo Then
             End
         End If
